@@ -57,41 +57,32 @@ Public Class Ustawienia
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "900 ")
         ElseIf ResolutionList.SelectedIndex = 13 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1280")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "720")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1024")
         ElseIf ResolutionList.SelectedIndex = 14 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1280")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "800")
-        ElseIf ResolutionList.SelectedIndex = 15 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1280")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1024")
-        ElseIf ResolutionList.SelectedIndex = 16 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1366")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "768")
-        ElseIf ResolutionList.SelectedIndex = 17 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1400")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1050")
-        ElseIf ResolutionList.SelectedIndex = 18 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1440")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "900")
-        ElseIf ResolutionList.SelectedIndex = 19 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "900")
-        ElseIf ResolutionList.SelectedIndex = 20 Then
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1024")
-        ElseIf ResolutionList.SelectedIndex = 21 Then
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1200")
-        ElseIf ResolutionList.SelectedIndex = 22 Then
+        ElseIf ResolutionList.SelectedIndex = 15 Then
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1680")
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1050")
-        ElseIf ResolutionList.SelectedIndex = 23 Then
+        ElseIf ResolutionList.SelectedIndex = 16 Then
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1920")
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1080")
-        ElseIf ResolutionList.SelectedIndex = 24 Then
+        ElseIf ResolutionList.SelectedIndex = 17 Then
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1920")
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1200")
+        ElseIf ResolutionList.SelectedIndex = 18 Then
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "2048")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1152")
+        ElseIf ResolutionList.SelectedIndex = 19 Then
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "2048")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1536")
+        ElseIf ResolutionList.SelectedIndex = 20 Then
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "2560")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1600")
+        ElseIf ResolutionList.SelectedIndex = 21 Then
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "2560")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "2048")
         End If
 
         'Admin config
@@ -125,6 +116,6 @@ Public Class Ustawienia
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-
+        Process.Start("http://" & LinkLabel1.Text)
     End Sub
 End Class
