@@ -25,21 +25,20 @@ Namespace Launcher
             Dim sectionAt As Integer = lines.FindIndex(Function(l) String.Equals(l.Trim(), "[" & section & "]", StringComparison.OrdinalIgnoreCase))
             If sectionAt < 0 Then
                 lines.Add("[" & section & "]")
-                lines.Add(key & "=" & value)
-            Else
-                Dim insertAt As Integer = sectionAt + 1
-                For i As Integer = sectionAt + 1 To lines.Count - 1
-                    Dim line As String = lines(i).Trim()
-                    If line.StartsWith("[") Then Exit For
-                    If line.Contains("=") AndAlso String.Equals(line.Split("="c)(0).Trim(), key, StringComparison.OrdinalIgnoreCase) Then
-                        lines.RemoveAt(i)
-                        insertAt = i
-                        Exit For
-                    End If
-                    If line <> "" Then insertAt = i + 1
-                Next
-                lines.Insert(insertAt, key & "=" & value)
+                sectionAt = lines.Count - 1
             End If
+            Dim insertAt As Integer = sectionAt + 1
+            For i As Integer = sectionAt + 1 To lines.Count - 1
+                Dim line As String = lines(i).Trim()
+                If line.StartsWith("[") Then Exit For
+                If line.Contains("=") AndAlso String.Equals(line.Split("="c)(0).Trim(), key, StringComparison.OrdinalIgnoreCase) Then
+                    lines.RemoveAt(i)
+                    insertAt = i
+                    Exit For
+                End If
+                If line <> "" Then insertAt = i + 1
+            Next
+            lines.Insert(insertAt, key & "=" & value)
             IO.File.WriteAllText(iniPath, String.Join(vbCrLf, lines) & vbCrLf)
         End Sub
     End Class
