@@ -55,7 +55,7 @@ Public Class Ustawienia
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "900")
         ElseIf ResolutionList.SelectedIndex = 12 Then
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
-            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "900 ")
+            Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "900")
         ElseIf ResolutionList.SelectedIndex = 13 Then
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportX", "1600")
             Launcher.GameLauncher.SaveToINI("WinDrv.WindowsClient", "FullscreenViewportY", "1024")

@@ -214,7 +214,7 @@ Module Tests
                                                        list.SelectedIndex = index
                                                        Click(d, "SaveButton")
                                                    End Sub)
-                            Dim written = File.ReadAllLines(Ini).Select(Function(l) l.Trim())
+                            Dim written = File.ReadAllLines(Ini)
                             Check(written.Contains("FullscreenViewportX=" & size(0)) AndAlso written.Contains("FullscreenViewportY=" & size(1).Trim()),
                                   String.Join("×", size) & " wrote " & String.Join("|", written))
                             index += 1
