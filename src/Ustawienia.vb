@@ -5,10 +5,9 @@
 Public Class Ustawienia
 
     ''' <summary>
-    ''' Bound to SaveButton despite its name. Each branch writes both FullscreenViewportX and
-    ''' FullscreenViewportY under WinDrv.WindowsClient, as strings.
+    ''' Each branch writes both FullscreenViewportX and FullscreenViewportY under WinDrv.WindowsClient, as strings.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         ' SaveToINI below takes only section, key and value, so this call must come first to name
         ' the file. The path is built from the launcher's own folder, not the current directory.
         Launcher.GameLauncher.GetINI(Application.StartupPath & "\Otchlan\System\Otchlan.ini")
