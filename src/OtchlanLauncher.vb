@@ -48,7 +48,7 @@ Public Class Otchłań
     End Sub
 
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles SettingsButton.Click
+    Private Sub SettingsButton_Click(sender As Object, e As EventArgs) Handles SettingsButton.Click
         Ustawienia.ShowDialog()
     End Sub
 
@@ -68,13 +68,13 @@ Public Class Otchłań
         End If
     End Sub
 
-    Private Sub NeonWars_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Otchłań_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
 
 
-    Private Sub Label2_Click(sender As System.Object, e As System.EventArgs) Handles Info01.Click
+    Private Sub Info01_Click(sender As System.Object, e As System.EventArgs) Handles Info01.Click
 
     End Sub
 End Class
